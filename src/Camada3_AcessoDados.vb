@@ -7,7 +7,7 @@ Public Class Camada3_AcessoDados
 
     Dim cnn As OleDbConnection
 
-    Dim strConexao As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=c:\dados\Cadastro.mdb;"
+    Dim strConexao As String = ConfigurationManager.ConnectionStrings("Cadastro").ConnectionString
 
     Function getAlunos(ByVal sql As String) As DataTable
 

@@ -1,0 +1,6 @@
+CREATE TABLE Clientes (
+    Id INTEGER PRIMARY KEY,
+    Nome TEXT,
+    Email TEXT,
+    Cidade TEXT
+);
