@@ -56,10 +56,8 @@ Public Class Aluno
     Public Overrides Function ToString() As String
         Dim ret As StringBuilder
         ret = New StringBuilder()
-        ' Parts are joined with no separator: Nome "Ana", Email "x@y" gives "Nome = AnaEmail =
-        ' x@y".
         ret.Append("Nome = ").Append(Me.Nome)
-        ret.Append("Email = ").Append(Me.Email)
+        ret.Append(", Email = ").Append(Me.Email)
 
         Return ret.ToString()
     End Function

@@ -44,4 +44,10 @@ Public Class AlunosTests
         Dim ex = Assert.Throws(Of Exception)(Function() New Camada3_AcessoDados().getAlunos("Select * from Clientes"))
         Assert.StartsWith("Erro ao acessar os dados : ", ex.Message)
     End Sub
+
+    <Fact>
+    Public Sub ToStringSeparaNomeEEmail()
+        Dim aluno As New Aluno With {.Nome = "Ana", .Email = "x@y"}
+        Assert.Equal("Nome = Ana, Email = x@y", aluno.ToString())
+    End Sub
 End Class
