@@ -1,11 +1,6 @@
 Option Strict On
 Option Explicit On
 
-
-Imports System.Data.SqlClient
-Imports System.Data.OleDb
-
-
 Public Class Camada2_Negocio
 
     Function getTodosAlunos() As DataTable
